@@ -38,6 +38,7 @@ namespace Origin3DScatter
         private System.Windows.Forms.Timer timer_AutoSend;
         private System.Windows.Forms.ComboBox comboBox_TimeDelay;
         private System.Windows.Forms.Button button_StartStop;
+        private System.Windows.Forms.Button button_SendOnce;
         private System.Windows.Forms.Label label_Time_Delay;
 
         #region UI
@@ -157,6 +158,7 @@ namespace Origin3DScatter
         private void enableControls(bool bConnected)
         {
             button_StartStop.Enabled = bConnected;
+            button_SendOnce.Enabled = bConnected;
             button_Init.Enabled = !bConnected;
         }
 
@@ -335,6 +337,7 @@ namespace Origin3DScatter
             this.label_Time_Delay = new System.Windows.Forms.Label();
             this.comboBox_TimeDelay = new System.Windows.Forms.ComboBox();
             this.button_StartStop = new System.Windows.Forms.Button();
+            this.button_SendOnce = new System.Windows.Forms.Button();
             this.SendDataToOrigin.SuspendLayout();
             this.SuspendLayout();
             // 
@@ -352,6 +355,7 @@ namespace Origin3DScatter
             // 
             this.SendDataToOrigin.Controls.Add(this.comboBox_TimeDelay);
             this.SendDataToOrigin.Controls.Add(this.button_StartStop);
+            this.SendDataToOrigin.Controls.Add(this.button_SendOnce);
             this.SendDataToOrigin.Controls.Add(this.label_Time_Delay);
             this.SendDataToOrigin.Controls.Add(this.InputZ);
             this.SendDataToOrigin.Controls.Add(this.InputY);
@@ -370,7 +374,6 @@ namespace Origin3DScatter
             // 
             this.InputZ.Location = new System.Drawing.Point(33, 58);
             this.InputZ.Name = "InputZ";
-            this.InputZ.ReadOnly = true;
             this.InputZ.Size = new System.Drawing.Size(160, 20);
             this.InputZ.TabIndex = 3;
             this.InputZ.KeyPress += new System.Windows.Forms.KeyPressEventHandler(this.InputZ_KeyPress);
@@ -379,7 +382,6 @@ namespace Origin3DScatter
             // 
             this.InputY.Location = new System.Drawing.Point(33, 90);
             this.InputY.Name = "InputY";
-            this.InputY.ReadOnly = true;
             this.InputY.Size = new System.Drawing.Size(160, 20);
             this.InputY.TabIndex = 3;
             this.InputY.KeyPress += new System.Windows.Forms.KeyPressEventHandler(this.InputY_KeyPress);
@@ -389,7 +391,6 @@ namespace Origin3DScatter
             this.InputX.BackColor = System.Drawing.SystemColors.Control;
             this.InputX.Location = new System.Drawing.Point(33, 26);
             this.InputX.Name = "InputX";
-            this.InputX.ReadOnly = true;
             this.InputX.Size = new System.Drawing.Size(160, 20);
             this.InputX.TabIndex = 3;
             this.InputX.KeyPress += new System.Windows.Forms.KeyPressEventHandler(this.InputX_KeyPress);
@@ -480,6 +481,16 @@ namespace Origin3DScatter
             this.button_StartStop.Text = "Start";
             this.button_StartStop.UseVisualStyleBackColor = true;
             this.button_StartStop.Click += new System.EventHandler(this.button_StartStop_Click);
+            // 
+            // button_SendOnce
+            // 
+            this.button_SendOnce.Location = new System.Drawing.Point(220, 26);
+            this.button_SendOnce.Name = "button_SendOnce";
+            this.button_SendOnce.Size = new System.Drawing.Size(77, 54);
+            this.button_SendOnce.TabIndex = 4;
+            this.button_SendOnce.Text = "Send Once";
+            this.button_SendOnce.UseVisualStyleBackColor = true;
+            this.button_SendOnce.Click += new System.EventHandler(this.button_SendOnce_Click);
             // 
             // Form3DScatter
             // 
