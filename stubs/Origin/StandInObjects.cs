@@ -357,7 +357,7 @@ namespace Origin
 			set
 			{
 				cols = value;
-				Say("matrix sheet set to " + cols + " columns x " + rows + " rows");
+				SaySize();
 			}
 		}
 
@@ -367,11 +367,16 @@ namespace Origin
 			set
 			{
 				rows = value;
-				Say("matrix sheet set to " + cols + " columns x " + rows + " rows");
+				SaySize();
 			}
 		}
 
 		public MatrixObjects MatrixObjects => objects;
+
+		private void SaySize()
+		{
+			Say("matrix sheet set to " + cols + " columns x " + rows + " rows");
+		}
 	}
 
 	internal class MatrixObjectList : StandInCollection<StandInMatrixObject>, MatrixObjects
