@@ -111,9 +111,14 @@ Public Class Form1
 
     Private Sub ButtonStartStop_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonStartStop.MouseClick
         If myTimer.Enabled = False Then
-            ' The combo box is editable, so its text is converted here on each start. It must be a
-            ' whole number of milliseconds above zero.
-            myTimer.Interval = Me.ComboBoxDelay.Text
+            ' The combo box is editable, so its text is converted here on each start. Text that is
+            ' no number of milliseconds above zero leaves the timer stopped, with a message.
+            Try
+                myTimer.Interval = Me.ComboBoxDelay.Text
+            Catch ex As Exception
+                TextBoxMessage.Text = "delay must be a number of ms above 0"
+                Return
+            End Try
             ButtonStartStop.Text = "Stop"
             myTimer.Start()
 

@@ -90,6 +90,13 @@ Public Class Form1Tests
     <Fact>
     Public Sub StartSendsEachIntervalUntilStop()
         Click("ButtonConnectAndInit")
+        For Each delay As String In {"abc", "0"}
+            Control("ComboBoxDelay").Text = delay
+            Click("ButtonStartStop")
+            Assert.False(MyTimer.Enabled, delay)
+            Assert.Equal("Start", Control("ButtonStartStop").Text)
+            Assert.Equal("delay must be a number of ms above 0", Message)
+        Next
         Control("ComboBoxDelay").Text = "300"
         Click("ButtonStartStop")
         Assert.True(MyTimer.Enabled)
