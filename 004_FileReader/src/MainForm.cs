@@ -178,6 +178,14 @@ namespace FileReader
         /// </summary>
         private void startSending()
         {
+            // Read once per run, before the inputs are disabled. The box is disabled while sending,
+            // so the value stays fixed. Text that is no whole number stops the start here.
+            if (!int.TryParse(this.textBox_Interval.Text, out m_nSendInterval))
+            {
+                this.ShowStatus("Sending interval must be a whole number of milliseconds.\r\n" + this.textBox_Interval.Text);
+                m_reader.Close();
+                return;
+            }
             this.textBox_DataFile.Enabled=false;
             this.textBox_ProjectName.Enabled = false;
             this.textBox_TargetWorkbook.Enabled = false;
@@ -188,8 +196,6 @@ namespace FileReader
             // Starting from now makes the first send wait one full interval.
             m_dtLastSent = System.DateTime.Now;
             m_nSendCount = 0;
-            // Read once per run. The box is disabled while sending, so the value stays fixed.
-            m_nSendInterval = int.Parse(this.textBox_Interval.Text);
 
             // The timer only polls. The user interval is applied in the Tick handler.
             this.timer_SendData.Interval = m_nTimerInterval;
@@ -376,11 +382,13 @@ namespace FileReader
             {   
                 // this also sets our COM instance
                 this.ShowStatus("Failed to connect to Origin.");
+                m_reader.Close();
                 return;
             }
             // The project is reloaded and the sheet cleared on every Start.
             if(false==this.initOrigin())
             {
+                m_reader.Close();
                 return;
             }
             this.startSending();

@@ -114,12 +114,14 @@ namespace FileReader.Tests
         }
 
         [Theory]
-        [InlineData("missing.txt", "RealTimeRead.opj", "Book1", "Data file does not exist.")]
-        [InlineData("bad.txt", "RealTimeRead.opj", "Book1", "Failed to open data file.")]
-        [InlineData("xyz.txt", "NoSuch.opj", "Book1", "Fail to load Origin project.")]
-        [InlineData("xyz.txt", "RealTimeRead.opj", "Book2", "Fail to find workbook specified")]
-        public void StartStopsWithAMessageWhereSomethingIsMissing(string dataFile, string project, string book, string message)
+        [InlineData("missing.txt", "RealTimeRead.opj", "Book1", "0", "Data file does not exist.")]
+        [InlineData("bad.txt", "RealTimeRead.opj", "Book1", "0", "Failed to open data file.")]
+        [InlineData("xyz.txt", "NoSuch.opj", "Book1", "0", "Fail to load Origin project.")]
+        [InlineData("xyz.txt", "RealTimeRead.opj", "Book2", "0", "Fail to find workbook specified")]
+        [InlineData("xyz.txt", "RealTimeRead.opj", "Book1", "", "Sending interval must be a whole number of milliseconds.")]
+        public void StartStopsWithAMessageWhereSomethingIsMissing(string dataFile, string project, string book, string interval, string message)
         {
+            Control("textBox_Interval").Text = interval;
             File.WriteAllText(Path.Combine(folder, "bad.txt"), "three\tfive\n");
             Control("textBox_DataFile").Text = Path.Combine(folder, dataFile);
             Control("textBox_ProjectName").Text = project;
@@ -128,6 +130,7 @@ namespace FileReader.Tests
             Assert.StartsWith(message, Status);
             Assert.False(SendTimer.Enabled);
             Assert.True(Control("button_Start").Enabled);
+            Assert.True(Control("textBox_Interval").Enabled);
         }
 
         [Fact]
