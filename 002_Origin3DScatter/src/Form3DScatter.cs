@@ -55,7 +55,7 @@ namespace Origin3DScatter
 
         /// <summary>
         /// Meant to run once, since success disables the connect button. If no Origin instance
-        /// answers, it returns before touching pages or controls.
+        /// answers, or the pages can't be prepared, it returns before enabling the controls.
         /// </summary>
         private void button_Init_Click(object sender, System.EventArgs e)
         {
@@ -141,6 +141,7 @@ namespace Origin3DScatter
             {
                 string strMsg = "Failed to prepare pages for plotting.\n" + ex.Message;
                 System.Windows.Forms.MessageBox.Show(strMsg, "Error");
+                return;
             }
 
             rnd = new Random(); // initialize random number generator
@@ -173,9 +174,16 @@ namespace Origin3DScatter
             }
             else
             {
+                // setup timer interval according to GUI combobox; it must be a whole number of
+                // milliseconds above zero, else the timer stays stopped
+                int nDelay;
+                if(!Int32.TryParse(comboBox_TimeDelay.Text, out nDelay) || nDelay <= 0)
+                {
+                    textBox_Message.Text = "Time delay must be a whole number of milliseconds above 0.";
+                    return;
+                }
                 button_StartStop.Text = "Stop";
-                // setup timer interval according to GUI combobox
-                timer_AutoSend.Interval = Int32.Parse(comboBox_TimeDelay.Text);
+                timer_AutoSend.Interval = nDelay;
                 timer_AutoSend.Start();
                 textBox_Message.Text = "Click \"Stop\" to stop sending data.";
             }
