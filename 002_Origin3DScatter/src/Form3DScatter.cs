@@ -224,9 +224,10 @@ namespace Origin3DScatter
             string strY = InputY.Text;
             string strZ = InputZ.Text;
 
-            data[0, 0] = strX.Length == 0 ? 0.0 : Double.Parse(strX);
-            data[0, 1] = strY.Length == 0 ? 0.0 : Double.Parse(strY);
-            data[0, 2] = strZ.Length == 0 ? 0.0 : Double.Parse(strZ);
+            // an empty box, or one with just the dot that the key filters let through, counts as 0
+            data[0, 0] = strX.Length == 0 || strX == "." ? 0.0 : Double.Parse(strX);
+            data[0, 1] = strY.Length == 0 || strY == "." ? 0.0 : Double.Parse(strY);
+            data[0, 2] = strZ.Length == 0 || strZ == "." ? 0.0 : Double.Parse(strZ);
 
             // send data to Origin Object model
             m_pWorksheet.SetData(data, -1, 0); // add to the first empty row

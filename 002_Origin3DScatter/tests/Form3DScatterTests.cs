@@ -119,7 +119,7 @@ namespace Origin3DScatter.Tests
         }
 
         [Fact]
-        public void SendOnceAppendsTheTypedPointWithAnEmptyBoxAsZero()
+        public void SendOnceAppendsTheTypedPointWithAnEmptyBoxOrALoneDotAsZero()
         {
             Button(form, "button_Init").PerformClick();
             Control(form, "InputX").Text = "1.5";
@@ -127,6 +127,10 @@ namespace Origin3DScatter.Tests
             Control(form, "InputZ").Text = "7";
             string sent = Run(() => Button(form, "button_SendOnce").PerformClick());
             Assert.Matches(@"^Origin: ScatterData: row \d+ from column 0: 1.5 0 7\s*$", sent);
+
+            Control(form, "InputX").Text = ".";
+            sent = Run(() => Button(form, "button_SendOnce").PerformClick());
+            Assert.Matches(@"^Origin: ScatterData: row \d+ from column 0: 0 0 7\s*$", sent);
         }
 
         [Theory]
