@@ -41,7 +41,7 @@ namespace FileReader
             getProjectName(ref strProject);
 
             // Load project
-            if(false == (bool)(m_pOrigin.Load(strProject, false)))
+            if(false == m_pOrigin.Load(strProject, false))
             {
                 this.ShowStatus("Fail to load Origin project.\r\n" + strProject );
                 return false;
@@ -159,7 +159,7 @@ namespace FileReader
         private void getProjectName(ref string strProject)
         {
             // The two strings are joined with no separator added.
-            strProject = (string)(m_pOrigin.get_LTStr("%Y")) + this.textBox_ProjectName.Text;
+            strProject = m_pOrigin.get_LTStr("%Y") + this.textBox_ProjectName.Text;
         }
 
 
