@@ -79,20 +79,17 @@ namespace Origin3DScatter
             try
             {
                 string strName;
-                object pWb; // the first layer of a page
 
                 // Get the name of the workbook
                 strName = "ScatterData";
                 // A found worksheet keeps the fixed name. Otherwise CreatePage returns the page
                 // name actually used, and the lookup below depends on that name.
                 if((m_pWorksheet = m_pOrigin.FindWorksheet(strName)) == null) 
-                    strName = m_pOrigin.CreatePage(2, strName, "Origin", 2);
+                    strName = m_pOrigin.CreatePage((int)PAGETYPES.OPT_WORKSHEET, strName, "Origin", 2);
 
                 // get the first layer of the workbook
-                pWb = m_pOrigin.WorksheetPages[strName].Layers[0];
-
                 // We will keep only the layer 0
-                m_pWorksheet = (Worksheet)pWb;
+                m_pWorksheet = (Worksheet)m_pOrigin.WorksheetPages[strName].Layers[0];
 
                 // set col count to 3
                 m_pWorksheet.Cols = 3;
@@ -112,12 +109,10 @@ namespace Origin3DScatter
                 // Get the graph name
                 strName = "3DScatterPlot";
                 if((m_pGraphLayer = m_pOrigin.FindGraphLayer(strName)) == null) 
-                    strName = m_pOrigin.CreatePage(3, strName, "3D", 2);
+                    strName = m_pOrigin.CreatePage((int)PAGETYPES.OPT_GRAPH, strName, "3D", 2);
 
                 // get the first layer of the page
-                pWb = m_pOrigin.GraphPages[strName].Layers[0];
-
-                m_pGraphLayer = (GraphLayer)pWb;
+                m_pGraphLayer = (GraphLayer)m_pOrigin.GraphPages[strName].Layers[0];
 
                 // data range covering all columns and rows of the worksheet
                 DataRange Range = m_pWorksheet.NewDataRange(0, 0, -1, -1);
