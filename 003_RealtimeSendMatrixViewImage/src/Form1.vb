@@ -67,8 +67,7 @@ Public Class Form1
                 nValue = i + j
                 ' Odd-numbered sends flip rows 251 and up, so consecutive sends alternate between
                 ' two images.
-                Dim k As Integer = n Mod 2
-                If k = 1 And i > 250 Then  'chessboard pattern
+                If n Mod 2 = 1 And i > 250 Then  'chessboard pattern
                     ' 1098 is the largest i + j (499 + 599), so this mirrors the ramp within
                     ' 0..1098. For example, the corner cell 1098 becomes 0. Values always stay
                     ' inside the UInt16 range.
@@ -89,12 +88,12 @@ Public Class Form1
         For i = 0 To NUM_COLORS Step 1
             ' Gives 257 boundaries for 256 color bands, spanning the full 0..1098 data range. For
             ' example, i = 128 gives 549.
-            lvls(i) = i * 1098 / 256
+            lvls(i) = i * 1098 / NUM_COLORS
         Next i
 
         'create color array, in BGR format,low is blue, max is red
         Dim r As Integer, b As Integer
-        For i = 0 To 255
+        For i = 0 To NUM_COLORS - 1
             r = i * 255 / 255    'scale
             b = (255 - i) * 255 / 255
             ' RGB packs red in the low byte and blue in the high byte. So i = 0 is pure blue and i
